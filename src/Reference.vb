@@ -411,3 +411,42 @@ Public Class DumpDataInLogFileCompletedEventArgs
         End Get
     End Property
 End Class
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code")>  _
+Public Class GetContactFilesAsPerCategoryCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+    
+    Private results() As Object
+    
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        Me.results = results
+    End Sub
+    
+    Public ReadOnly Property Result() As String
+        Get
+            Me.RaiseExceptionIfNecessary
+            Return CType(Me.results(0),String)
+        End Get
+    End Property
+End Class
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+Public Delegate Sub GetPathImageQRCodeCompletedEventHandler(ByVal sender As Object, ByVal e As GetPathImageQRCodeCompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+Public Delegate Sub LoadUserinfoCompletedEventHandler(ByVal sender As Object, ByVal e As LoadUserinfoCompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+Public Delegate Sub GetF1IdentListCompletedEventHandler(ByVal sender As Object, ByVal e As GetF1IdentListCompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+Public Delegate Sub GetCurrenciesRate_AtDateCompletedEventHandler(ByVal sender As Object, ByVal e As GetCurrenciesRate_AtDateCompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+Public Delegate Sub DumpDataInLogFileCompletedEventHandler(ByVal sender As Object, ByVal e As DumpDataInLogFileCompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+Public Delegate Sub GetContactFilesAsPerCategoryCompletedEventHandler(ByVal sender As Object, ByVal e As GetContactFilesAsPerCategoryCompletedEventArgs)
