@@ -43,7 +43,7 @@ Public Module StandIn
             body = New XElement(Service + (name & "Response"), New XElement(Service + (name & "Result"), Carry(name, operation.Elements().ToList())))
         Catch ex As Exception
             context.Response.StatusCode = 500
-            body = New XElement(Soap + "Fault", New XElement("faultcode", "soap:Server"), New XElement("faultstring", ex.Message))
+            body = New XElement(Soap + "Fault", New XElement("faultcode", "soap:Server"), New XElement("faultstring", ex.Message), New XElement("detail"))
         End Try
         context.Response.ContentType = "text/xml; charset=utf-8"
         Dim envelope As New XElement(Soap + "Envelope", New XAttribute(XNamespace.Xmlns + "soap", Soap), New XElement(Soap + "Body", body))
